@@ -500,6 +500,11 @@ Public Class frmMain
         cmb1.SelectedIndex = 0
         cbCapture.SelectedIndex = 0
 
+        ' Saved choices come after the defaults, so they win.
+        LoadSettings()
+        LoadFiles()
+        LoadOptions()
+
         ' Timer.Interval throws ArgumentOutOfRangeException if voTimer is below 1.
         Timer1.Interval = voTimer
         Timer1.Enabled = False
