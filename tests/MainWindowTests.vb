@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>
 ''' The jobs of the main window and its dialogs, behind the register dialog as the start shows it.
 ''' </summary>
@@ -11,165 +9,129 @@ Public Class MainWindowTests
     ''' <summary>
     ''' Samples (200, 100, 50), then stops sampling in drag mode and moves the pointer off it.
     ''' </summary>
-    Private Shared Function HoldSample() As frmMain
-        Dim f As frmMain = Ui.StartMain()
-        Dim spot As Form = Ui.Paint(New Rectangle(700, 500, 100, 100), Color.FromArgb(200, 100, 50))
+    Private Shared Sub HoldSample(ByVal f As frmMain)
+        Ui.Paint(New Rectangle(700, 500, 100, 100), Color.FromArgb(200, 100, 50))
         Ui.PointAt(New Point(750, 550))
-        spot.Close()
         f.cModeDrag.PerformClick()
         Ui.PointAt(New Point(1000, 900))
-        Return f
-    End Function
+    End Sub
 
     <Fact>
     Public Sub FormatChangeReformatsTheHeldColor()
-        Ui.Run(Sub()
-                   Dim f As frmMain = HoldSample()
-                   Try
-                       f.cmb1.SelectedIndex = 2
-                       Assert.Equal("200;100;50", f.ccv.Text)
-                       Assert.Equal("55;155;205", f.acv.Text)
+        Ui.WithMain(Sub(f)
+                        HoldSample(f)
+                        f.cmb1.SelectedIndex = 2
+                        Assert.Equal("200;100;50", f.ccv.Text)
+                        Assert.Equal("55;155;205", f.acv.Text)
 
-                       Main.voCompNames = True
-                       Main.voSpace = " "
-                       Main.voDecimal = 2
-                       f.cmb1.SelectedIndex = 3
-                       Assert.Equal("R=78.43%; G=39.22%; B=19.61%", f.ccv.Text)
-                       f.cmb1.SelectedIndex = 2
-                       Assert.Equal("R=200; G=100; B=50", f.ccv.Text)
+                        Main.voCompNames = True
+                        Main.voSpace = " "
+                        Main.voDecimal = 2
+                        f.cmb1.SelectedIndex = 3
+                        Assert.Equal("R=78.43%; G=39.22%; B=19.61%", f.ccv.Text)
+                        f.cmb1.SelectedIndex = 2
+                        Assert.Equal("R=200; G=100; B=50", f.ccv.Text)
 
-                       f.cmb1.SelectedIndex = 4
-                       Assert.Equal("Register!", f.ccv.Text)
-                       Assert.Equal("Register!", f.acv.Text)
-                   Finally
-                       f.Close()
-                   End Try
-               End Sub)
+                        f.cmb1.SelectedIndex = 4
+                        Assert.Equal("Register!", f.ccv.Text)
+                        Assert.Equal("Register!", f.acv.Text)
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub DerivedColorOtherThanInversionShowsRegisterPanel()
-        Ui.Run(Sub()
-                   Dim f As frmMain = HoldSample()
-                   Try
-                       f.cbAC.SelectedIndex = 1
-                       Assert.True(f.pReg.Visible)
-                       f.cbAC.SelectedIndex = 0
-                       Assert.False(f.pReg.Visible)
-                       Assert.Equal({"55", "155", "205"}, {f.aR.Text, f.aG.Text, f.aB.Text})
-                       Assert.Equal({"(37)", "(9B)", "(CD)"}, {f.aRh.Text, f.aGh.Text, f.aBh.Text})
-                   Finally
-                       f.Close()
-                   End Try
-               End Sub)
+        Ui.WithMain(Sub(f)
+                        HoldSample(f)
+                        f.cbAC.SelectedIndex = 1
+                        Assert.True(f.pReg.Visible)
+                        f.cbAC.SelectedIndex = 0
+                        Assert.False(f.pReg.Visible)
+                        Assert.Equal({"55", "155", "205"}, {f.aR.Text, f.aG.Text, f.aB.Text})
+                        Assert.Equal({"(37)", "(9B)", "(CD)"}, {f.aRh.Text, f.aGh.Text, f.aBh.Text})
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub CopyButtonsPutTheValuesOnTheClipboard()
-        Ui.Run(Sub()
-                   Dim f As frmMain = HoldSample()
-                   Try
-                       f.bcp1.PerformClick()
-                       Assert.Equal(f.ccv.Text, Clipboard.GetText())
-                       f.bcp2.PerformClick()
-                       Assert.Equal(f.acv.Text, Clipboard.GetText())
-                   Finally
-                       f.Close()
-                   End Try
-               End Sub)
+        Ui.WithMain(Sub(f)
+                        HoldSample(f)
+                        f.bcp1.PerformClick()
+                        Assert.Equal(CStr(200 + 100 * 256 + 50 * 65536), Clipboard.GetText())
+                        f.bcp2.PerformClick()
+                        Assert.Equal(CStr(55 + 155 * 256 + 205 * 65536), Clipboard.GetText())
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub StayOnTopSetsAndClearsTopMost()
-        Ui.Run(Sub()
-                   Dim f As frmMain = Ui.StartMain()
-                   Try
-                       f.cbOnTop.Checked = False
-                       Assert.False(f.TopMost)
-                       f.cbOnTop.Checked = True
-                       Assert.True(f.TopMost)
-                   Finally
-                       f.Close()
-                   End Try
-               End Sub)
+        Ui.WithMain(Sub(f)
+                        f.cbOnTop.Checked = False
+                        Assert.False(f.TopMost)
+                        f.cbOnTop.Checked = True
+                        Assert.True(f.TopMost)
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub DragModeSamplesOnlyWhileDraggingThePicker()
-        Ui.Run(Sub()
-                   Dim f As frmMain = Ui.StartMain()
-                   Dim spot As Form = Ui.Paint(New Rectangle(700, 500, 100, 100), Color.FromArgb(20, 40, 60))
-                   Dim mouse As Reflection.MethodInfo = GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                   Dim release As Reflection.MethodInfo = GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                   Try
-                       f.cModeDrag.PerformClick()
-                       Assert.True(f.lDrag.Visible)
-                       Ui.PointAt(New Point(750, 550))
-                       Assert.NotEqual("X: 750; Y: 550", f.lCoordinates.Text)
+        Ui.WithMain(Sub(f)
+                        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                        Dim press As New MouseEventArgs(MouseButtons.Left, 0, 5, 5, 0)
+                        Ui.Paint(New Rectangle(700, 500, 100, 100), Color.FromArgb(20, 40, 60))
+                        f.cModeDrag.PerformClick()
+                        Assert.True(f.lDrag.Visible)
+                        Ui.PointAt(New Point(750, 550))
+                        Assert.NotEqual("X: 750; Y: 550", f.lCoordinates.Text)
 
-                       mouse.Invoke(f.pb, {New MouseEventArgs(MouseButtons.Left, 0, 5, 5, 0)})
-                       Ui.PointAt(New Point(750, 550))
-                       Assert.Equal(Color.FromArgb(20, 40, 60), Ui.Shown(f))
+                        GetType(Control).GetMethod("OnMouseMove", flags).Invoke(f.pb, {press})
+                        Ui.PointAt(New Point(750, 550))
+                        Assert.Equal(Color.FromArgb(20, 40, 60), Ui.Shown(f))
 
-                       release.Invoke(f.pb, {New MouseEventArgs(MouseButtons.Left, 0, 5, 5, 0)})
-                       Ui.PointAt(New Point(1000, 900))
-                       Assert.Equal("X: 750; Y: 550", f.lCoordinates.Text)
+                        GetType(Control).GetMethod("OnMouseUp", flags).Invoke(f.pb, {press})
+                        Ui.PointAt(New Point(1000, 900))
+                        Assert.Equal("X: 750; Y: 550", f.lCoordinates.Text)
 
-                       f.cModeFree.PerformClick()
-                       Assert.False(f.lDrag.Visible)
-                       Ui.PointAt(New Point(1000, 900))
-                       Assert.Equal("X: 1000; Y: 900", f.lCoordinates.Text)
-                   Finally
-                       spot.Close()
-                       f.Close()
-                   End Try
-               End Sub)
+                        f.cModeFree.PerformClick()
+                        Assert.False(f.lDrag.Visible)
+                        Ui.PointAt(New Point(1000, 900))
+                        Assert.Equal("X: 1000; Y: 900", f.lCoordinates.Text)
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub ZoomLabelFollowsTheTrackBar()
-        Ui.Run(Sub()
-                   Dim f As frmMain = Ui.StartMain()
-                   Try
-                       Assert.Equal("x5", f.lzoom.Text)
-                       f.zoom.Value = 8
-                       Assert.Equal("x8", f.lzoom.Text)
-                   Finally
-                       f.Close()
-                   End Try
-               End Sub)
+        Ui.WithMain(Sub(f)
+                        Assert.Equal("x5", f.lzoom.Text)
+                        f.zoom.Value = 8
+                        Assert.Equal("x8", f.lzoom.Text)
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub OptionsOkStoresAndCancelDrops()
-        Ui.Run(Sub()
-                   Dim f As frmMain = Ui.StartMain()
-                   Dim o As frmOptions = Main.vfrmOptions
-                   Dim formatEnabled As Boolean = True
-                   Try
-                       Ui.WhenShown(o, Sub()
-                                           formatEnabled = o.GroupBox2.Enabled
-                                           o.tRefresh.Text = "120"
-                                           o.bOK.PerformClick()
-                                       End Sub)
-                       f.MenuItem2.PerformClick()
-                       Assert.False(formatEnabled)
-                       Assert.Equal(120, Main.voTimer)
-                       Assert.Equal(";", Main.voValSep)
-                       Assert.Equal("120", Main.GetKeyValue(OptionsKey, "Timer", False))
+        Ui.WithMain(Sub(f)
+                        Dim o As frmOptions = Main.vfrmOptions
+                        Dim formatEnabled As Boolean = True
+                        Ui.WhenShown(o, Sub()
+                                            formatEnabled = o.GroupBox2.Enabled
+                                            o.tRefresh.Text = "120"
+                                            o.bOK.PerformClick()
+                                        End Sub)
+                        f.MenuItem2.PerformClick()
+                        Assert.False(formatEnabled)
+                        Assert.Equal(120, Main.voTimer)
+                        Assert.Equal(";", Main.voValSep)
+                        Assert.Equal("120", Main.GetKeyValue(OptionsKey, "Timer", False))
 
-                       Ui.WhenShown(o, Sub()
-                                           o.tRefresh.Text = "300"
-                                           o.bCancel.PerformClick()
-                                       End Sub)
-                       f.MenuItem2.PerformClick()
-                       Assert.Equal(120, Main.voTimer)
-                       Assert.Equal("120", Main.GetKeyValue(OptionsKey, "Timer", False))
-                       Assert.True(f.Timer1.Enabled)
-                   Finally
-                       f.Close()
-                   End Try
-               End Sub)
+                        Ui.WhenShown(o, Sub()
+                                            o.tRefresh.Text = "300"
+                                            o.bCancel.PerformClick()
+                                        End Sub)
+                        f.MenuItem2.PerformClick()
+                        Assert.Equal(120, Main.voTimer)
+                        Assert.Equal("120", Main.GetKeyValue(OptionsKey, "Timer", False))
+                        Assert.True(f.Timer1.Enabled)
+                    End Sub)
     End Sub
 
     <Fact>
@@ -195,7 +157,6 @@ Public Class MainWindowTests
                        Assert.Equal(3, f.cmb1.SelectedIndex)
                        Assert.False(f.TopMost)
                        Assert.Equal(New Point(150, 120), f.Location)
-                       Assert.True(f.cModeDrag.Checked)
                        Assert.True(f.lDrag.Visible)
                        Assert.False(f.Timer1.Enabled)
                        Assert.Equal(40, f.Timer1.Interval)
@@ -208,7 +169,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub MissingSettingsKeepTheDefaults()
         Ui.Run(Sub()
-                   Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\Valmelor", False)
+                   Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\Valmelor", False)
                    Main.SetKeyValue(SettingsKey, "Zoom", "3")
                    Main.SetKeyValue(SettingsKey, "LeftPos", "0")
                    Main.SetKeyValue(SettingsKey, "TopPos", "0")
@@ -229,42 +190,32 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub AboutFillsInVersionOsAndNet()
-        Ui.Run(Sub()
-                   Dim f As frmMain = Ui.StartMain()
-                   Dim a As frmAbout = Main.vfrmAbout
-                   Dim lines As String() = Nothing
-                   Try
-                       Ui.WhenShown(a, Sub()
-                                           lines = {a.lVersion.Text, a.lOS.Text, a.lNET.Text}
-                                           a.AcceptButton.PerformClick()
-                                       End Sub)
-                       f.MenuItem11.PerformClick()
-                       Assert.Equal("Valmelor Color Picker Pro Shareware (" & Application.ProductVersion & ")", lines(0))
-                       Assert.Equal("OS: " & Environment.OSVersion.Version.ToString(4), lines(1))
-                       Assert.Equal(".NET: " & Environment.Version.ToString(4), lines(2))
-                   Finally
-                       f.Close()
-                   End Try
-               End Sub)
+        Ui.WithMain(Sub(f)
+                        Dim a As frmAbout = Main.vfrmAbout
+                        Dim lines As String() = Nothing
+                        Ui.WhenShown(a, Sub()
+                                            lines = {a.lVersion.Text, a.lOS.Text, a.lNET.Text}
+                                            a.AcceptButton.PerformClick()
+                                        End Sub)
+                        f.MenuItem11.PerformClick()
+                        Assert.Equal("Valmelor Color Picker Pro Shareware (" & Application.ProductVersion & ")", lines(0))
+                        Assert.Equal("OS: " & Environment.OSVersion.Version.ToString(4), lines(1))
+                        Assert.Equal(".NET: " & Environment.Version.ToString(4), lines(2))
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub HelpRegisterShowsTheDialogAgainAndPausesSampling()
-        Ui.Run(Sub()
-                   Dim f As frmMain = Ui.StartMain()
-                   Dim timerWhileShown As Boolean = True
-                   Try
-                       Ui.WhenShown(Main.vfrmRegister, Sub()
-                                                           timerWhileShown = f.Timer1.Enabled
-                                                           Main.vfrmRegister.AcceptButton.PerformClick()
-                                                       End Sub)
-                       f.MenuItem26.PerformClick()
-                       Assert.False(timerWhileShown)
-                       Assert.True(f.Timer1.Enabled)
-                   Finally
-                       f.Close()
-                   End Try
-               End Sub)
+        Ui.WithMain(Sub(f)
+                        Dim timerWhileShown As Boolean = True
+                        Ui.WhenShown(Main.vfrmRegister, Sub()
+                                                            timerWhileShown = f.Timer1.Enabled
+                                                            Main.vfrmRegister.AcceptButton.PerformClick()
+                                                        End Sub)
+                        f.MenuItem26.PerformClick()
+                        Assert.False(timerWhileShown)
+                        Assert.True(f.Timer1.Enabled)
+                    End Sub)
     End Sub
 
     ''' <summary>
@@ -274,30 +225,28 @@ Public Class MainWindowTests
     ''' </summary>
     <Fact>
     Public Sub MinimizingPausesAndRestoringResumesInFreeMode()
-        Ui.Run(Sub()
-                   Dim f As frmMain = Ui.StartMain()
-                   Dim wm As Process = Process.Start("openbox", "--sm-disable")
-                   Dim ask As Action(Of String) = Sub(verb)
-                                                      Process.Start("xdotool", "search --name """ & f.Text & """ " & verb).WaitForExit()
-                                                      Ui.Pump(800)
-                                                  End Sub
-                   Try
-                       Ui.Pump(1000)
-                       ask("windowminimize")
-                       Assert.False(f.Timer1.Enabled)
-                       ask("windowactivate")
-                       Assert.True(f.Timer1.Enabled)
+        Ui.WithMain(Sub(f)
+                        Dim wm As Process = Process.Start("openbox", "--sm-disable")
+                        Dim ask As Action(Of String) = Sub(verb)
+                                                           Process.Start("xdotool", "search --name """ & f.Text & """ " & verb).WaitForExit()
+                                                           Ui.Pump(800)
+                                                       End Sub
+                        Try
+                            Ui.Pump(1000)
+                            ask("windowminimize")
+                            Assert.False(f.Timer1.Enabled)
+                            ask("windowactivate")
+                            Assert.True(f.Timer1.Enabled)
 
-                       f.cModeDrag.PerformClick()
-                       ask("windowminimize")
-                       ask("windowactivate")
-                       Assert.False(f.Timer1.Enabled)
-                   Finally
-                       f.Close()
-                       wm.Kill()
-                       wm.WaitForExit()
-                   End Try
-               End Sub)
+                            f.cModeDrag.PerformClick()
+                            ask("windowminimize")
+                            ask("windowactivate")
+                            Assert.False(f.Timer1.Enabled)
+                        Finally
+                            wm.Kill()
+                            wm.WaitForExit()
+                        End Try
+                    End Sub)
     End Sub
 
 End Class

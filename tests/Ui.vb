@@ -9,6 +9,7 @@ Imports System.Threading
 Friend Module Ui
 
     Private host As Control
+    Private ReadOnly painted As New List(Of Form)
 
     Public Sub Run(ByVal body As Action)
         If host Is Nothing Then
@@ -72,6 +73,24 @@ Friend Module Ui
         Return f
     End Function
 
+    ''' <summary>
+    ''' Runs body on a started frmMain, then closes it and the windows that Paint opened.
+    ''' </summary>
+    Public Sub WithMain(ByVal body As Action(Of frmMain))
+        Run(Sub()
+                Dim f As frmMain = StartMain()
+                Try
+                    body(f)
+                Finally
+                    f.Close()
+                    For Each spot As Form In painted
+                        spot.Close()
+                    Next
+                    painted.Clear()
+                End Try
+            End Sub)
+    End Sub
+
     Public Sub Pump(ByVal ms As Integer)
         Dim until As Date = Date.Now.AddMilliseconds(ms)
         While Date.Now < until
@@ -89,6 +108,7 @@ Friend Module Ui
         If leftWidth > 0 Then f.Controls.Add(New Panel With {.Dock = DockStyle.Left, .Width = leftWidth, .BackColor = left})
         f.Show()
         f.Bounds = bounds
+        painted.Add(f)
         Pump(200)
         Return f
     End Function
