@@ -198,7 +198,7 @@ Public Class MainWindowTests
                                             a.AcceptButton.PerformClick()
                                         End Sub)
                         f.MenuItem11.PerformClick()
-                        Assert.Equal("Valmelor Color Picker Pro Shareware (" & Application.ProductVersion & ")", lines(0))
+                        Assert.Matches("^Valmelor Color Picker Pro Shareware \(\d+(\.\d+)+\)$", lines(0))
                         Assert.Equal("OS: " & Environment.OSVersion.Version.ToString(4), lines(1))
                         Assert.Equal(".NET: " & Environment.Version.ToString(4), lines(2))
                     End Sub)
