@@ -147,23 +147,18 @@ Public Class MainWindowTests
                    f.cModeDrag.PerformClick()
                    Main.voTimer = 40
                    f.Close()
-                   Main.voTimer = 75
-
-                   f = Ui.StartMain(False)
-                   Try
-                       Assert.Equal("x8", f.lzoom.Text)
-                       Assert.Equal(2, f.cbCapture.SelectedIndex)
-                       Assert.Equal(3, f.cbAC.SelectedIndex)
-                       Assert.Equal(3, f.cmb1.SelectedIndex)
-                       Assert.False(f.TopMost)
-                       Assert.Equal(New Point(150, 120), f.Location)
-                       Assert.True(f.lDrag.Visible)
-                       Assert.False(f.Timer1.Enabled)
-                       Assert.Equal(40, f.Timer1.Interval)
-                   Finally
-                       f.Close()
-                   End Try
                End Sub)
+        Ui.WithMain(Sub(f)
+                        Assert.Equal("x8", f.lzoom.Text)
+                        Assert.Equal(2, f.cbCapture.SelectedIndex)
+                        Assert.Equal(3, f.cbAC.SelectedIndex)
+                        Assert.Equal(3, f.cmb1.SelectedIndex)
+                        Assert.False(f.TopMost)
+                        Assert.Equal(New Point(150, 120), f.Location)
+                        Assert.True(f.lDrag.Visible)
+                        Assert.False(f.Timer1.Enabled)
+                        Assert.Equal(40, f.Timer1.Interval)
+                    End Sub, clean:=False)
     End Sub
 
     <Fact>
@@ -173,19 +168,16 @@ Public Class MainWindowTests
                    Main.SetKeyValue(SettingsKey, "Zoom", "3")
                    Main.SetKeyValue(SettingsKey, "LeftPos", "0")
                    Main.SetKeyValue(SettingsKey, "TopPos", "0")
-                   Dim f As frmMain = Ui.StartMain(False)
-                   Try
-                       Assert.Equal("x3", f.lzoom.Text)
-                       Assert.Equal(0, f.cbCapture.SelectedIndex)
-                       Assert.Equal("Numerical (OLE)", f.cmb1.Text)
-                       Assert.True(f.TopMost)
-                       Assert.NotEqual(Point.Empty, f.Location)
-                       Assert.True(f.Timer1.Enabled)
-                       Assert.Equal(75, f.Timer1.Interval)
-                   Finally
-                       f.Close()
-                   End Try
                End Sub)
+        Ui.WithMain(Sub(f)
+                        Assert.Equal("x3", f.lzoom.Text)
+                        Assert.Equal(0, f.cbCapture.SelectedIndex)
+                        Assert.Equal("Numerical (OLE)", f.cmb1.Text)
+                        Assert.True(f.TopMost)
+                        Assert.NotEqual(Point.Empty, f.Location)
+                        Assert.True(f.Timer1.Enabled)
+                        Assert.Equal(75, f.Timer1.Interval)
+                    End Sub, clean:=False)
     End Sub
 
     <Fact>

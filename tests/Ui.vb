@@ -49,16 +49,14 @@ Friend Module Ui
 
     ''' <summary>
     ''' Shows frmMain as the start does, and closes the register dialog with its OK button, after
-    ''' whileRegisterShown. With clean, the options start at the Options dialog's values and the
-    ''' registry is empty.
+    ''' whileRegisterShown. The options start at the Options dialog's values; with clean, the
+    ''' registry is empty too.
     ''' </summary>
     Public Function StartMain(Optional ByVal clean As Boolean = True, Optional ByVal whileRegisterShown As Action(Of frmMain) = Nothing) As frmMain
-        If clean Then
-            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\Valmelor", False)
-            Main.voValSep = ";" : Main.voEqualSep = "=" : Main.voSpace = ""
-            Main.voCompNames = False : Main.voDecimal = 0 : Main.voTimer = 75
-        End If
-        ' LoadFiles gives these their columns once a program run.
+        If clean Then Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\Valmelor", False)
+        ' As a new run of the program has them.
+        Main.voValSep = ";" : Main.voEqualSep = "=" : Main.voSpace = ""
+        Main.voCompNames = False : Main.voDecimal = 0 : Main.voTimer = 75
         Main.dtHTML = New DataTable
         Main.dtExtHTML = New DataTable
         Dim f As New frmMain
@@ -74,9 +72,9 @@ Friend Module Ui
     ''' <summary>
     ''' Runs body on a started frmMain, then closes it and the windows that Paint opened.
     ''' </summary>
-    Public Sub WithMain(ByVal body As Action(Of frmMain))
+    Public Sub WithMain(ByVal body As Action(Of frmMain), Optional ByVal clean As Boolean = True)
         Run(Sub()
-                Dim f As frmMain = StartMain()
+                Dim f As frmMain = StartMain(clean)
                 Try
                     body(f)
                 Finally
