@@ -33,11 +33,10 @@ static int (*previous)(Display *, XErrorEvent *);
 static void begin(void) { XSync(dpy, False); x_failed = 0; previous = XSetErrorHandler(note_error); }
 static int end(void) { XSync(dpy, False); XSetErrorHandler(previous); return !x_failed; }
 
+/* Between begin() and end(): a bad drawable gives 0. */
 static int size_of(Drawable d, int *w, int *h) {
     Window root; int x, y; unsigned int uw, uh, border, depth;
-    begin();
-    Status ok = XGetGeometry(dpy, d, &root, &x, &y, &uw, &uh, &border, &depth);
-    if (!end() || !ok) return 0;
+    if (!XGetGeometry(dpy, d, &root, &x, &y, &uw, &uh, &border, &depth)) return 0;
     *w = (int)uw; *h = (int)uh;
     return 1;
 }
@@ -70,10 +69,11 @@ int GetCursorPos(POINTAPI *p) {
 /* 0x00BBGGRR, or CLR_INVALID for a point outside the drawable. */
 unsigned int GetPixel(int hdc, int x, int y) {
     int w, h;
-    if (!display() || !size_of((Drawable)hdc, &w, &h)) return CLR_INVALID;
-    if (x < 0 || y < 0 || x >= w || y >= h) return CLR_INVALID;
+    XImage *img = NULL;
+    if (!display()) return CLR_INVALID;
     begin();
-    XImage *img = XGetImage(dpy, (Drawable)hdc, x, y, 1, 1, AllPlanes, ZPixmap);
+    if (size_of((Drawable)hdc, &w, &h) && x >= 0 && y >= 0 && x < w && y < h)
+        img = XGetImage(dpy, (Drawable)hdc, x, y, 1, 1, AllPlanes, ZPixmap);
     if (!end() || !img) { if (img) XDestroyImage(img); return CLR_INVALID; }
     unsigned long p = XGetPixel(img, 0, 0);
     unsigned int c = (unsigned int)(channel(p, img->red_mask) | channel(p, img->green_mask) << 8 |
@@ -86,20 +86,21 @@ unsigned int GetPixel(int hdc, int x, int y) {
  * pixels outside the source drawable come out black. Only SRCCOPY is used, so rop is not read. */
 int StretchBlt(int hdcDest, int xDest, int yDest, int wDest, int hDest, int hdcSrc, int xSrc,
                int ySrc, int wSrc, int hSrc, unsigned int rop) {
-    int sw, sh, dw, dh, ok = 0;
+    int sw = 0, sh = 0, dw = 0, dh = 0, ok = 0;
     (void)rop;
     if (!display() || wDest <= 0 || hDest <= 0 || wSrc <= 0 || hSrc <= 0) return 0;
-    if (!size_of((Drawable)hdcSrc, &sw, &sh) || !size_of((Drawable)hdcDest, &dw, &dh)) return 0;
+    begin();
+    int sized = size_of((Drawable)hdcSrc, &sw, &sh) && size_of((Drawable)hdcDest, &dw, &dh);
 
     /* The part of the source that lies on the source drawable. */
     int x0 = xSrc < 0 ? 0 : xSrc, y0 = ySrc < 0 ? 0 : ySrc;
     int x1 = xSrc + wSrc > sw ? sw : xSrc + wSrc, y1 = ySrc + hSrc > sh ? sh : ySrc + hSrc;
     XImage *src = NULL;
-    if (x1 > x0 && y1 > y0) {
-        begin();
+    if (sized && x1 > x0 && y1 > y0)
         src = XGetImage(dpy, (Drawable)hdcSrc, x0, y0, x1 - x0, y1 - y0, AllPlanes, ZPixmap);
-        if (!end() && src) { XDestroyImage(src); src = NULL; }
-    }
+    int clean = end();
+    if (!sized) return 0;
+    if (!clean && src) { XDestroyImage(src); src = NULL; }
 
     /* Only the part of the destination that lies on the destination drawable is drawn. */
     int dx0 = xDest < 0 ? 0 : xDest, dy0 = yDest < 0 ? 0 : yDest;
