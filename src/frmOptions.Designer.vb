@@ -152,6 +152,7 @@ Partial Class frmOptions
         '
         'bOK
         '
+        Me.bOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.bOK.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.bOK.Location = New System.Drawing.Point(112, 224)
         Me.bOK.Name = "bOK"

@@ -107,29 +107,60 @@ Public Class MainWindowTests
                     End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Goes through Capture > Options... as a user does, with real clicks and keys (xdotool) and
+    ''' openbox as the window manager, from a second thread while the UI thread runs the dialogs:
+    ''' the second showing must really be on the screen.
+    ''' </summary>
     <Fact>
     Public Sub OptionsOkStoresAndCancelDrops()
         Ui.WithMain(Sub(f)
                         Dim o As frmOptions = Main.vfrmOptions
                         Dim formatEnabled As Boolean = True
-                        Ui.WhenShown(o, Sub()
-                                            formatEnabled = o.GroupBox2.Enabled
-                                            o.tRefresh.Text = "120"
-                                            o.bOK.PerformClick()
-                                        End Sub)
-                        f.MenuItem2.PerformClick()
+                        Dim shownAgain As Boolean = False
+                        Dim refreshShownAgain As String = Nothing
+                        Dim wm As Process = Process.Start("openbox", "--sm-disable")
+                        Dim xdotool As Func(Of String, Boolean) = Function(args)
+                                                                      Dim p As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                                                                      p.StandardOutput.ReadToEnd()
+                                                                      p.WaitForExit()
+                                                                      Thread.Sleep(800)
+                                                                      Return p.ExitCode = 0
+                                                                  End Function
+                        Dim openOptions As Func(Of Boolean) = Function()
+                                                                  xdotool("search --onlyvisible --name """ & f.Text & """ mousemove --window %1 20 10 click 1")
+                                                                  xdotool("search --onlyvisible --name """ & f.Text & """ mousemove --window %1 40 50 click 1")
+                                                                  Return xdotool("search --onlyvisible --name ^Options$")
+                                                              End Function
+                        Dim user As New Thread(Sub()
+                                                   openOptions()
+                                                   f.Invoke(New MethodInvoker(Sub() formatEnabled = o.GroupBox2.Enabled))
+                                                   xdotool("type 120")
+                                                   xdotool("search --onlyvisible --name ^&OK$ mousemove --window %1 10 10 click 1")
+                                                   shownAgain = openOptions()
+                                                   f.Invoke(New MethodInvoker(Sub() refreshShownAgain = o.tRefresh.Text))
+                                                   xdotool("type 300")
+                                                   xdotool("key Escape")
+                                                   ' Without it on the screen, Escape can't reach it: close it as Cancel does.
+                                                   If Not shownAgain Then f.Invoke(New MethodInvoker(Sub() o.DialogResult = DialogResult.Cancel))
+                                               End Sub)
+                        Try
+                            Ui.Pump(1000)
+                            user.Start()
+                            While user.IsAlive
+                                Ui.Pump(50)
+                            End While
+                        Finally
+                            wm.Kill()
+                            wm.WaitForExit()
+                        End Try
                         Assert.False(formatEnabled)
+                        Assert.True(shownAgain)
+                        Assert.Equal("120", refreshShownAgain)
                         Assert.Equal(120, Main.voTimer)
                         Assert.Equal(";", Main.voValSep)
                         Assert.Equal("120", Main.GetKeyValue(OptionsKey, "Timer", False))
-
-                        Ui.WhenShown(o, Sub()
-                                            o.tRefresh.Text = "300"
-                                            o.bCancel.PerformClick()
-                                        End Sub)
-                        f.MenuItem2.PerformClick()
-                        Assert.Equal(120, Main.voTimer)
-                        Assert.Equal("120", Main.GetKeyValue(OptionsKey, "Timer", False))
+                        Assert.True(f.Enabled)
                         Assert.True(f.Timer1.Enabled)
                     End Sub)
     End Sub
