@@ -119,7 +119,6 @@ Public Class MainWindowTests
                         Dim formatEnabled As Boolean = True
                         Dim shownAgain As Boolean = False
                         Dim refreshShownAgain As String = Nothing
-                        Dim wm As Process = Process.Start("openbox", "--sm-disable")
                         Dim xdotool As Func(Of String, Boolean) = Function(args)
                                                                       Dim p As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
                                                                       p.StandardOutput.ReadToEnd()
@@ -144,16 +143,12 @@ Public Class MainWindowTests
                                                    ' Without it on the screen, Escape can't reach it: close it as Cancel does.
                                                    If Not shownAgain Then f.Invoke(New MethodInvoker(Sub() o.DialogResult = DialogResult.Cancel))
                                                End Sub)
-                        Try
-                            Ui.Pump(1000)
-                            user.Start()
-                            While user.IsAlive
-                                Ui.Pump(50)
-                            End While
-                        Finally
-                            wm.Kill()
-                            wm.WaitForExit()
-                        End Try
+                        Ui.WithWindowManager(Sub()
+                                                 user.Start()
+                                                 While user.IsAlive
+                                                     Ui.Pump(50)
+                                                 End While
+                                             End Sub)
                         Assert.False(formatEnabled)
                         Assert.True(shownAgain)
                         Assert.Equal("120", refreshShownAgain)
@@ -249,26 +244,21 @@ Public Class MainWindowTests
     <Fact>
     Public Sub MinimizingPausesAndRestoringResumesInFreeMode()
         Ui.WithMain(Sub(f)
-                        Dim wm As Process = Process.Start("openbox", "--sm-disable")
                         Dim ask As Action(Of String) = Sub(verb)
                                                            Process.Start("xdotool", "search --name """ & f.Text & """ " & verb).WaitForExit()
                                                            Ui.Pump(800)
                                                        End Sub
-                        Try
-                            Ui.Pump(1000)
-                            ask("windowminimize")
-                            Assert.False(f.Timer1.Enabled)
-                            ask("windowactivate")
-                            Assert.True(f.Timer1.Enabled)
+                        Ui.WithWindowManager(Sub()
+                                                 ask("windowminimize")
+                                                 Assert.False(f.Timer1.Enabled)
+                                                 ask("windowactivate")
+                                                 Assert.True(f.Timer1.Enabled)
 
-                            f.cModeDrag.PerformClick()
-                            ask("windowminimize")
-                            ask("windowactivate")
-                            Assert.False(f.Timer1.Enabled)
-                        Finally
-                            wm.Kill()
-                            wm.WaitForExit()
-                        End Try
+                                                 f.cModeDrag.PerformClick()
+                                                 ask("windowminimize")
+                                                 ask("windowactivate")
+                                                 Assert.False(f.Timer1.Enabled)
+                                             End Sub)
                     End Sub)
     End Sub
 

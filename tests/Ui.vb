@@ -87,6 +87,20 @@ Friend Module Ui
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Runs body with openbox as the window manager, as on a desktop, and stops openbox after it.
+    ''' </summary>
+    Public Sub WithWindowManager(ByVal body As Action)
+        Dim wm As Process = Process.Start("openbox", "--sm-disable")
+        Try
+            Pump(1000)
+            body()
+        Finally
+            wm.Kill()
+            wm.WaitForExit()
+        End Try
+    End Sub
+
     Public Sub Pump(ByVal ms As Integer)
         Dim until As Date = Date.Now.AddMilliseconds(ms)
         While Date.Now < until
