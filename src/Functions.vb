@@ -263,16 +263,16 @@ Module Functions
             If cLab.A >= 0 And cLab.B >= 0 Then
                 V = 0
             ElseIf cLab.A > 0 And cLab.B < 0 Then
-                V = 1
+                V = 4
             ElseIf cLab.A < 0 And cLab.B < 0 Then
                 V = 2
-            ElseIf cLab.A < 0 And cLab.B > 0 Then
-                V = 3
+            ElseIf cLab.A < 0 And cLab.B >= 0 Then
+                V = 2
             End If
 
             cLCH.H = (Math.Atan(cLab.B / cLab.A) + V * Math.PI / 2) / (2 * Math.PI)
 
-            If cLCH.H < 0 Then cLCH.H += Math.PI / 2
+            If cLCH.H < 0 Then cLCH.H += 1
         End If
 
         cLCH.H *= 360
@@ -616,8 +616,8 @@ Module Functions
     ''' <returns>RGB</returns>
     ''' <remarks>Return</remarks>
     Public Function IDtoRGB(ByVal cID As Integer) As Functions.RGB
-        IDtoRGB.R = cID Mod 256
-        IDtoRGB.G = ((cID And &HFF00FF00) / 256)
+        IDtoRGB.R = cID And &HFF
+        IDtoRGB.G = ((cID And &HFF00) / 256)
         IDtoRGB.B = ((cID And &HFF0000) / 65536)
     End Function
     ''' <summary>
@@ -641,9 +641,8 @@ Module Functions
     ''' <returns>device ID</returns>
     ''' <remarks>Return</remarks>
     Public Function RGBtoID(ByVal cRGB As Functions.RGB) As Integer
-        ' ToArgb always sets alpha to 255, so the high bit is set and the Integer is negative for
-        ' every color. White gives -1.
-        RGBtoID = Color.FromArgb(cRGB.R, cRGB.G, cRGB.B).ToArgb
+        ' ToWin32 gives R + G*256 + B*65536, the layout that GetPixel returns and IDtoRGB reads.
+        RGBtoID = ColorTranslator.ToWin32(Color.FromArgb(cRGB.R, cRGB.G, cRGB.B))
     End Function
 #End Region
 #Region "Other Color Model Structures"

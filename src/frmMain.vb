@@ -126,11 +126,13 @@ Public Class frmMain
             apg.DrawLine(p, CInt(aP.Width / 2), CInt(2 * (aP.Height / 6)), CInt(aP.Width / 2), CInt(4 * (aP.Height / 6)))
         Else
             ' aP is shown at 1:1, so the half-side is just Q + 0.5 screen pixels.
-            apg.DrawLine(p, CInt(((cP.Width / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Height / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Width / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Height / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))))
-            apg.DrawLine(p, CInt(((cP.Width / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Height / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Width / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Height / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))))
-            apg.DrawLine(p, CInt(((cP.Width / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Height / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Width / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Height / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))))
-            apg.DrawLine(p, CInt(((cP.Width / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Height / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Width / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((cP.Height / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))))
+            apg.DrawLine(p, CInt(((aP.Width / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Height / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Width / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Height / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))))
+            apg.DrawLine(p, CInt(((aP.Width / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Height / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Width / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Height / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))))
+            apg.DrawLine(p, CInt(((aP.Width / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Height / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Width / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Height / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))))
+            apg.DrawLine(p, CInt(((aP.Width / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Height / 2) - (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Width / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))), CInt(((aP.Height / 2) + (1 * (cbCapture.SelectedIndex + 0.5)))))
         End If
+
+        p.Dispose()
 
     End Sub
 
