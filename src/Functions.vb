@@ -263,7 +263,7 @@ Module Functions
             If cLab.A >= 0 And cLab.B >= 0 Then
                 V = 0
             ElseIf cLab.A > 0 And cLab.B < 0 Then
-                V = 4
+                V = 0
             ElseIf cLab.A < 0 And cLab.B < 0 Then
                 V = 2
             ElseIf cLab.A < 0 And cLab.B >= 0 Then
