@@ -702,12 +702,14 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Sampling stops here. The last colour stays on screen and in vcCol, so format changes can
-    ''' still reformat it.
+    ''' In drag mode sampling stops here. The last colour stays on screen and in vcCol, so format
+    ''' changes can still reformat it. Free mode keeps sampling.
     ''' </summary>
     Private Sub pb_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pb.MouseUp
 
-        Timer1.Enabled = False
+        If cModeDrag.Checked = True Then
+            Timer1.Enabled = False
+        End If
         pb.Cursor = Cursors.Default
 
     End Sub

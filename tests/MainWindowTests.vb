@@ -95,6 +95,10 @@ Public Class MainWindowTests
                         Assert.False(f.lDrag.Visible)
                         Ui.PointAt(New Point(1000, 900))
                         Assert.Equal("X: 1000; Y: 900", f.lCoordinates.Text)
+
+                        GetType(Control).GetMethod("OnMouseUp", flags).Invoke(f.pb, {press})
+                        Ui.PointAt(New Point(750, 550))
+                        Assert.Equal("X: 750; Y: 550", f.lCoordinates.Text)
                     End Sub)
     End Sub
 
