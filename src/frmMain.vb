@@ -142,7 +142,6 @@ Public Class frmMain
     ''' </summary>
     Private Function GetAverageColor(ByVal HDC As Integer, ByVal X As Integer, ByVal Y As Integer) As Functions.RGB
 
-        Dim iB As Integer, iG As Integer, iR As Integer
         Dim R As Functions.RGB
         Dim tR As Integer, tG As Integer, tB As Integer
         Dim cnt As Integer = -1
@@ -151,7 +150,7 @@ Public Class frmMain
         Dim Y2 As Integer
         Dim Q As Integer = cbCapture.SelectedIndex
         Dim tID As Integer
-        Dim ar(CInt(((Q * 2 + 1) ^ 2) - 1)) As Object
+        Dim ar(CInt(((Q * 2 + 1) ^ 2) - 1)) As Integer
 
         For X2 = 1 To (Q * 2) + 1
             For Y2 = 1 To (Q * 2) + 1
@@ -175,7 +174,7 @@ Public Class frmMain
 
         For I As Integer = 0 To UBound(ar)
 
-            R = Functions.IDtoRGB(CInt(ar(I)))
+            R = Functions.IDtoRGB(ar(I))
 
             ' Sums stay small: at most 49 * 255 = 12495 per channel.
             tR = tR + R.R
@@ -195,8 +194,7 @@ Public Class frmMain
     End Function
 
     Public Sub GetDcColor()
-        Dim tColor As Double
-        Dim iDCc As Integer
+        Dim tColor As Integer
         Dim R As Integer
         Dim G As Integer
         Dim B As Integer
@@ -211,8 +209,8 @@ Public Class frmMain
         lCoordinates.Text = "X: " & CStr(mPos.X) & "; Y: " & CStr(mPos.Y)
 
         If cbCapture.SelectedIndex = 0 Then
-            tColor = GetPixel(iDC, CInt(mPos.X), CInt(mPos.Y))
-            tcRGB = Functions.IDtoRGB(CInt(tColor))
+            tColor = GetPixel(iDC, mPos.X, mPos.Y)
+            tcRGB = Functions.IDtoRGB(tColor)
         Else
             tcRGB = GetAverageColor(iDC, mPos.X, mPos.Y)
         End If
@@ -244,7 +242,7 @@ Public Class frmMain
 
         Me.acv.Text = Me.CalcVal(vaCol)
 
-        Dim iReleaseDC As Integer = ReleaseDC(0, iDC)
+        ReleaseDC(0, iDC)
 
     End Sub
 
@@ -291,7 +289,6 @@ Public Class frmMain
         Dim s2vals As Double
         Dim s3vals As Double
         Dim s4vals As Double
-        Dim sRes As String
         Dim iID As Integer
         Dim s11 As String
         Dim s22 As String
@@ -305,7 +302,6 @@ Public Class frmMain
         Dim s2str As String
         Dim s3str As String
         Dim s4str As String
-        Dim voRes As String
         Dim R As Integer
         Dim G As Integer
         Dim B As Integer
@@ -471,13 +467,9 @@ Public Class frmMain
                     sCompName = s1str & us1 & voValSep & voSpace & s2str & us2 & voValSep & voSpace & s3str & us3
                 End If
             End If
-        Else
-            sCompName = sCompName
         End If
 
-        voRes = sCompName
-
-        Return voRes
+        Return sCompName
 
     End Function
 
@@ -832,13 +824,13 @@ Public Class frmMain
     ''' </summary>
     Private Sub bcp1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bcp1.Click
 
-        Clipboard.SetDataObject(CType(Me.ccv.Text, Object))
+        Clipboard.SetDataObject(Me.ccv.Text)
 
     End Sub
 
     Private Sub bcp2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bcp2.Click
 
-        Clipboard.SetDataObject(CType(Me.acv.Text, Object))
+        Clipboard.SetDataObject(Me.acv.Text)
 
     End Sub
 
