@@ -14,7 +14,7 @@ Imports Microsoft.Win32
 
 #Region " Color Picker Pro "
 
-#Region " Form1 "
+#Region " frmMain "
 
 ''' <summary>
 ''' Main window. Each timer tick samples the screen under the cursor and refreshes the previews,
@@ -31,11 +31,11 @@ Public Class frmMain
     ''' </summary>
     Private vcCol As Functions.RGB
     ''' <summary>
-    ''' Last derived colour, written by CalcVal2.
+    ''' Last derived colour, written by CalcDerivedColor.
     ''' </summary>
     Private vaCol As Functions.RGB
     ''' <summary>
-    ''' Stays False until Form1_Load completes. The combo box handlers check it.
+    ''' Stays False until frmMain_Load completes. The combo box handlers check it.
     ''' </summary>
     Private vLoaded As Boolean = False
 
@@ -236,9 +236,9 @@ Public Class frmMain
         cc.BackColor = Color.FromArgb(R, G, B)
         Me.ccv.Text = Me.CalcVal(tcRGB)
 
-        ' CalcVal2 must run before acv is formatted, because it updates vaCol. Calling it later
-        ' would format the previous tick's derived colour.
-        Me.CalcVal2(tcRGB)
+        ' CalcDerivedColor must run before acv is formatted, because it updates vaCol. Calling it
+        ' later would format the previous tick's derived colour.
+        Me.CalcDerivedColor(tcRGB)
 
         Me.acv.Text = Me.CalcVal(vaCol)
 
@@ -246,7 +246,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub CalcVal2(ByVal cRGB As Functions.RGB)
+    Private Sub CalcDerivedColor(ByVal cRGB As Functions.RGB)
 
         Dim vacRGB As Functions.RGB
         Dim aRGBC As String = cbAC.SelectedItem.ToString
@@ -481,7 +481,7 @@ Public Class frmMain
         lzoom.Text = "x" & CStr(zoom.Value)
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' These Graphics objects are kept for the life of the form. What they draw is not retained
         ' on repaint, so the marker is redrawn on every tick.
@@ -592,7 +592,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         SaveOptions()
         SaveSettings()
@@ -807,13 +807,13 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Recomputes the derived colour from vcCol before formatting it. CalcVal2 is what refreshes
-    ''' vaCol.
+    ''' Recomputes the derived colour from vcCol before formatting it. CalcDerivedColor is what
+    ''' refreshes vaCol.
     ''' </summary>
     Private Sub cbAC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAC.SelectedIndexChanged
 
         If vLoaded = True Then
-            CalcVal2(vcCol)
+            CalcDerivedColor(vcCol)
             acv.Text = CalcVal(vaCol)
         End If
 
