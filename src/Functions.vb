@@ -25,27 +25,27 @@ Module Functions
     Public Function RGBtoCMYK(ByVal Red As Integer, ByVal Green As Integer, ByVal Blue As Integer) As Functions.CMYK
         Dim cCMY As Functions.CMY
         Dim cCMYK As Functions.CMYK
-        Dim cMY, bMin As Single
+        Dim vC, bMin As Single
 
         cCMY = Functions.RGBtoCMY(Red, Green, Blue)
 
-        cMY = cCMY.C / 255
-        Dim cMY1 As Single = cCMY.M / 255
-        Dim cMY2 As Single = cCMY.Y / 255
+        vC = cCMY.C / 255
+        Dim vM As Single = cCMY.M / 255
+        Dim vY As Single = cCMY.Y / 255
 
         ' Starting at 1, the largest possible fraction, leaves bMin holding the smallest of the
         ' three after the tests.
         bMin = 1
 
-        If cMY < bMin Then bMin = cMY
-        If cMY1 < bMin Then bMin = cMY1
-        If cMY2 < bMin Then bMin = cMY2
+        If vC < bMin Then bMin = vC
+        If vM < bMin Then bMin = vM
+        If vY < bMin Then bMin = vY
 
         ' Subtracting K leaves at least one ink at 0. All four results are percentages rounded
         ' into Integer fields. Example: RGB(51, 102, 153) gives C 40, M 20, Y 0, K 40.
-        cCMYK.C = (cMY - bMin) * 100
-        cCMYK.M = (cMY1 - bMin) * 100
-        cCMYK.Y = (cMY2 - bMin) * 100
+        cCMYK.C = (vC - bMin) * 100
+        cCMYK.M = (vM - bMin) * 100
+        cCMYK.Y = (vY - bMin) * 100
         cCMYK.K = bMin * 100
 
         Return cCMYK
@@ -160,14 +160,12 @@ Module Functions
 
         ' Observer. = 2°, Illuminant = D65
 
-        Dim X As Double = cR * 0.412453 + cG * 0.357580 + cB * 0.180423
-        Dim Y As Double = cR * 0.212671 + cG * 0.715160 + cB * 0.072169
-        Dim Z As Double = cR * 0.019334 + cG * 0.119193 + cB * 0.950227
+        Dim cXYZ As XYZ
+        cXYZ.X = cR * 0.412453 + cG * 0.357580 + cB * 0.180423
+        cXYZ.Y = cR * 0.212671 + cG * 0.715160 + cB * 0.072169
+        cXYZ.Z = cR * 0.019334 + cG * 0.119193 + cB * 0.950227
 
-        Dim Color As New XYZ
-        Color.X = X : Color.Y = Y : Color.Z = Z
-
-        Return Color
+        Return cXYZ
 
     End Function
     ''' <summary>
@@ -226,13 +224,9 @@ Module Functions
             Z = (7.787 * Z) + (16 / 116)
         End If
 
-        Dim lL As Double = (116 * Y) - 16
-        Dim lA As Double = 500 * (X - Y)
-        Dim lB As Double = 200 * (Y - Z)
-
-        cLab.L = lL
-        cLab.A = lA
-        cLab.B = lB
+        cLab.L = (116 * Y) - 16
+        cLab.A = 500 * (X - Y)
+        cLab.B = 200 * (Y - Z)
         Return cLab
 
     End Function
@@ -288,7 +282,7 @@ Module Functions
     ''' <remarks>Return</remarks>
     Public Function RGBtoLuv(ByVal Red As Integer, ByVal Green As Integer, ByVal Blue As Integer) As Functions.Luv
         Dim cXYZ As Functions.XYZ
-        Dim e, n As Double
+        Dim uWhite, vWhite As Double
         Dim cLuv As Functions.Luv
         cXYZ = Functions.RGBtoXYZ(Red, Green, Blue)
         ' For black the denominator is 0, so u and v come out NaN.
@@ -304,18 +298,14 @@ Module Functions
             L = 7.787 * L + 16 / 116
         End If
 
-        ' These equal 4X/(X+15Y+3Z) and 9Y/(X+15Y+3Z) for X=95.047, Y=100, Z=108.883, the white
-        ' point RGBtoLab divides by, so white gives u and v of about 0.
-        e = 0.19783982482140777
-        n = 0.46833630293240974
+        ' ucap and vcap of the white point that RGBtoLab divides by, so white gives u and v of
+        ' about 0.
+        uWhite = 4 * 95.047 / (95.047 + 15 * 100 + 3 * 108.883)
+        vWhite = 9 * 100 / (95.047 + 15 * 100 + 3 * 108.883)
 
-        Dim lL As Double = 116.0 * L - 16
-        Dim lU As Double = 13 * lL * (ucap - e)
-        Dim lV As Double = 13 * lL * (vcap - n)
-
-        cLuv.L = lL
-        cLuv.u = lU
-        cLuv.v = lV
+        cLuv.L = 116.0 * L - 16
+        cLuv.u = 13 * cLuv.L * (ucap - uWhite)
+        cLuv.v = 13 * cLuv.L * (vcap - vWhite)
         Return cLuv
     End Function
     ''' <summary>
@@ -400,10 +390,10 @@ Module Functions
     ''' <remarks>Return</remarks>
     Public Function RGBtoYCbCr(ByVal Red As Integer, ByVal Green As Integer, ByVal Blue As Integer) As Functions.YCbCr
         RGBtoYCbCr.Y = 0.299 * Red + 0.587 * Green + 0.114 * Blue
-        ' 1.772 is 2 × (1 - 0.114) and 1.402 is 2 × (1 - 0.299), which bounds Cb and Cr to ±127.5,
-        ' so pure blue gives Cb 127.5. No offset is added, so both are signed.
-        RGBtoYCbCr.Cb = (Blue - RGBtoYCbCr.Y) / 1.772
-        RGBtoYCbCr.Cr = (Red - RGBtoYCbCr.Y) / 1.4020000000000001
+        ' Dividing by 2 × (1 - the channel's Y weight) bounds Cb and Cr to ±127.5, so pure blue
+        ' gives Cb 127.5. No offset is added, so both are signed.
+        RGBtoYCbCr.Cb = (Blue - RGBtoYCbCr.Y) / (2 * (1 - 0.114))
+        RGBtoYCbCr.Cr = (Red - RGBtoYCbCr.Y) / (2 * (1 - 0.299))
     End Function
     ''' <summary>
     ''' Converting RGB values into LMS format
