@@ -1,12 +1,8 @@
 Module Operations
     Private Function WebizeValue(ByVal TheValue As Byte) As Byte
-        Dim retVal As Byte
-
         ' This rounds to the nearest multiple of 51, giving six levels from 0 to 255. 200 / 51 =
         ' 3.92 rounds to 4, so 200 becomes 204. Since 51 is odd, no value sits exactly halfway.
-        retVal = (CLng(TheValue / 51) * 51)
-
-        Return retVal
+        Return CLng(TheValue / 51) * 51
     End Function
     Public Function Invert(ByVal cRGB As RGB) As RGB
 
@@ -105,6 +101,6 @@ Module Operations
 
     Private Function LoopThrough(ByVal valA As Double, ByVal valB As Double, ByVal vMin As Double, ByVal vMax As Double) As Double
         If valA + valB > vMax Then Return valA + valB - vMax + vMin
-        Return Math.Abs((valA + valB))
+        Return Math.Abs(valA + valB)
     End Function
 End Module
