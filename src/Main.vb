@@ -15,7 +15,7 @@ Module Main
     Public voTimer As Integer = 75
 
     ' Beside the Settings key that frmMain.SaveSettings writes.
-    Private Const OptionsKey As String = "SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Options\\"
+    Private Const OptionsKey As String = "SOFTWARE\Valmelor\Color Picker Pro\1\Options\"
 
 #End Region
 

@@ -608,28 +608,28 @@ Public Class frmMain
         Dim iResult As String
         Dim pos As New Point
 
-        iResult = GetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "Zoom", False)
+        iResult = GetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "Zoom", False)
         ' A value outside the range 1 to 10 (Minimum, and the default Maximum) throws. CInt also
         ' throws on non-numeric text.
         If iResult <> "" Then zoom.Value = CInt(iResult)
 
-        iResult = GetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "Capture", False)
+        iResult = GetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "Capture", False)
         ' An index past the end of the item list throws ArgumentOutOfRangeException.
         If iResult <> "" Then cbCapture.SelectedIndex = CInt(iResult)
 
-        iResult = GetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "AC", False)
+        iResult = GetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "AC", False)
         If iResult <> "" Then cbAC.SelectedIndex = CInt(iResult)
 
-        iResult = GetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "Format", False)
+        iResult = GetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "Format", False)
         If iResult <> "" Then cmb1.SelectedIndex = CInt(iResult)
 
-        iResult = GetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "OnTop", False)
+        iResult = GetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "OnTop", False)
         ' In a single-line If, both colon-joined statements run only when the value is present.
         If iResult <> "" Then cbOnTop.Checked = CBool(iResult) : Me.TopMost = cbOnTop.Checked
 
-        iResult = GetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "LeftPos", False)
+        iResult = GetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "LeftPos", False)
         If iResult <> "" Then pos.X = CInt(iResult)
-        iResult = GetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "TopPos", False)
+        iResult = GetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "TopPos", False)
         If iResult <> "" Then pos.Y = CInt(iResult)
         ' A saved position of (0, 0) counts as no saved position, so a window placed exactly at
         ' the top-left corner opens at its default location.
@@ -638,7 +638,7 @@ Public Class frmMain
             Me.Location = pos
         End If
 
-        iResult = GetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "Mode", False)
+        iResult = GetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "Mode", False)
         If iResult <> "" Then
             ' 0 means free mode. Any other number means drag mode, matching what SaveSettings
             ' writes.
@@ -662,21 +662,21 @@ Public Class frmMain
     ''' </summary>
     Private Sub SaveSettings()
 
-        SetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "Zoom", CStr(zoom.Value))
-        SetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "Capture", CStr(cbCapture.SelectedIndex))
-        SetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "AC", CStr(cbAC.SelectedIndex))
-        SetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "Format", CStr(cmb1.SelectedIndex))
+        SetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "Zoom", CStr(zoom.Value))
+        SetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "Capture", CStr(cbCapture.SelectedIndex))
+        SetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "AC", CStr(cbAC.SelectedIndex))
+        SetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "Format", CStr(cmb1.SelectedIndex))
         ' CStr(Boolean) writes "True" or "False", which CBool reads back in LoadSettings.
-        SetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "OnTop", CStr(cbOnTop.Checked))
-        SetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "LeftPos", CStr(Me.Location.X))
-        SetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "TopPos", CStr(Me.Location.Y))
+        SetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "OnTop", CStr(cbOnTop.Checked))
+        SetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "LeftPos", CStr(Me.Location.X))
+        SetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "TopPos", CStr(Me.Location.Y))
         Dim val As Integer
         If cModeFree.Checked = True Then
             val = 0
         Else
             val = 1
         End If
-        SetKeyValue("SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\", "Mode", CStr(val))
+        SetKeyValue("SOFTWARE\Valmelor\Color Picker Pro\1\Settings\", "Mode", CStr(val))
 
     End Sub
 

@@ -3,8 +3,8 @@
 ''' </summary>
 Public Class MainWindowTests
 
-    Private Const SettingsKey As String = "SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Settings\\"
-    Private Const OptionsKey As String = "SOFTWARE\\Valmelor\\Color Picker Pro\\1\\Options\\"
+    Private Const SettingsKey As String = "SOFTWARE\Valmelor\Color Picker Pro\1\Settings\"
+    Private Const OptionsKey As String = "SOFTWARE\Valmelor\Color Picker Pro\1\Options\"
 
     ''' <summary>
     ''' Samples (200, 100, 50), then stops sampling in drag mode and moves the pointer off it.
